@@ -108,7 +108,7 @@ Public Class DataDbType
     ''' Neither type field is set here. The type properties read only the client, so they work with
     ''' either constructor.
     ''' </summary>
-    Public Overloads Sub New(ByVal DatabaseClient As DatabaseClient)
+    Public Sub New(ByVal DatabaseClient As DatabaseClient)
         mClient = DatabaseClient
     End Sub
 
@@ -116,7 +116,7 @@ Public Class DataDbType
     ''' Type is read as an OleDbType or a SqlDbType number depending on the client. An unknown
     ''' client leaves both fields at 0.
     ''' </summary>
-    Public Overloads Sub New(ByVal DatabaseClient As DatabaseClient, ByVal Type As Integer)
+    Public Sub New(ByVal DatabaseClient As DatabaseClient, ByVal Type As Integer)
         mClient = DatabaseClient
         If mClient.Client = DatabaseClient.dbClient.MSACCESS Then
             moleDbType = Type

@@ -70,7 +70,7 @@ Public Class DatabaseNavigator
     ''' </summary>
     Public Function CurrentRow() As DataRow
         If C.BindingContext(DataSource).Count > 0 Then
-            Return CType(C.BindingContext(DataSource).Current, DataRow)
+            Return CType(C.BindingContext(DataSource).Current, DataRowView).Row
         End If
     End Function
 
