@@ -384,7 +384,7 @@ Public Class ReferrenceDataSet
             step1 = 65
             ' REF_TextFieldDefinitions is also loaded by LoadTextFieldDefinitions, so either
             ' method can replace this table in mdsS.
-            DatabaseTools.DBTools.LoadData(mcnnS, mdsS, mdaReferences, "REF_TextFieldDefinitions", "REF_TextFieldDefinitions", "FieldID", "", "FieldID", True, True, True, "")
+            LoadTextFieldDefinitions()
 
             step1 = 66
             DatabaseTools.DBTools.LoadData(mcnnS, mdsS, mdaReferences, "refPOAExemptDiags", "refPOAExemptDiags", "POAExemptDiag", "", "POAExemptDiag", True, True, True, "")
