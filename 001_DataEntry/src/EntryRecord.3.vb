@@ -32,7 +32,7 @@ Partial Public Class EntryRecord
         ValidateEndDate()
     End Sub
 
-    Private Sub chkCopyDates_CheckedChanged(sender As Object, e As EventArgs)
+    Private Sub chkCopyDates_CheckedChanged(sender As Object, e As EventArgs) Handles chkCopyDates.CheckedChanged
         My.Settings.CopyDates = chkCopyDates.Checked
         ' Saving at once keeps the choice across restarts.
         My.Settings.Save()

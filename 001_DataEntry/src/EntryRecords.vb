@@ -37,7 +37,7 @@ Public Class EntryRecords
     End Sub
 
     ''' <summary>
-    ''' This overload does not fill the lookup, so the editor stays disabled.
+    ''' Opens a data set already made, as for a new file.
     ''' </summary>
     Public Sub LoadRecords(ByVal EntryData As EntryDataSet, ByVal ReferrenceDataSet As ReferrenceData.ReferrenceDataSet)
 
@@ -45,6 +45,7 @@ Public Class EntryRecords
         mFilename = mEntryData.Filename
         mRefData = ReferrenceDataSet
         Record.ToggleEnabled(False)
+        LoadPCNs()
 
         InitControl()
 
@@ -73,7 +74,7 @@ Public Class EntryRecords
         lookRecords.Properties.ValueMember = "ID"
         lookRecords.Properties.BestFitMode = BestFitMode.BestFitResizePopup
 
-        If mEntryData.GetProject = EntryDataSet.DataProject.OIF Then
+        If mEntryData.GetProject = EntryDataSet.DataProject.ASC Then
 
             lookRecords.Properties.Columns.Item("MedicalRecordNumber").Visible = False
 
@@ -266,6 +267,7 @@ Public Class EntryRecords
 
         Next
 
+        LoadPCNs(True)
         mEntryData.UpdateStats()
 
     End Sub

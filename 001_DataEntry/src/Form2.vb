@@ -193,7 +193,7 @@ Partial Public Class Form2
         ' Example: ProviderID 7 with Inpatient gives the pattern "(007)*IP*.dat" in the data
         ' folder. The abbreviation must stay in step with ProjectAbbrev in EntryNodeTag.
         For Each Entry In System.IO.Directory.GetFiles(My.Settings.DataFolder, "(" & Row.Item("ProviderID").ToString.PadLeft(3, "0") & ")*" & Project & "*.dat")
-            Dim dot As Short = Entry.LastIndexOf("\")
+            Dim dot As Short = Entry.LastIndexOfAny("\/")
             Dim RawFilename As String = Entry.Substring(dot + 1, Entry.Length - dot - 1)
             ' Bare file names shorter than 15 characters are skipped and get no file node.
             If RawFilename.Length >= 15 Then
@@ -313,7 +313,7 @@ Partial Public Class Form2
         ' Folder "C:\Out" and Filename "abc.Encrypted".
         EncryptedFilename = ExportFilename & ".Encrypted"
         Dim fullname As String = EncryptedFilename
-        Dim DelimBegin As Short = fullname.LastIndexOf("\")
+        Dim DelimBegin As Short = fullname.LastIndexOfAny("\/")
         Dim Filename As String = fullname.Substring(DelimBegin + 1, fullname.Length - DelimBegin - 1)
         Dim Folder As String = fullname.Substring(0, DelimBegin)
 
@@ -476,7 +476,7 @@ Partial Public Class Form2
     End Sub
 
 
-    Private Sub trlFiles_FocusedNodeChanged(sender As Object, e As FocusedNodeChangedEventArgs)
+    Private Sub trlFiles_FocusedNodeChanged(sender As Object, e As FocusedNodeChangedEventArgs) Handles trlFiles.FocusedNodeChanged
         Me.SetMenus()
     End Sub
 
@@ -624,5 +624,33 @@ Partial Public Class Form2
 
     Private Sub butHelp_ItemClick(sender As Object, e As ItemClickEventArgs) Handles butHelp.ItemClick
         System.Diagnostics.Process.Start("http://www.provider-help.example/Downloads/UB04DataEntry/UB04DataEntryHelp.pdf")
+    End Sub
+
+    ''' <summary>
+    ''' Opens the data folder's providers and the Support reference database beside the program,
+    ''' fills the tree and sets the menus.
+    ''' </summary>
+    Private Sub InitControl()
+        OpenProviders()
+        mRefData = New ReferrenceData.ReferrenceDataSet(Application.StartupPath & "\Support.dat")
+        mRefData.LoadPatientVisitReferences()
+        Me.SetMenus()
+    End Sub
+
+    Private Sub OpenProviders()
+        mProvData = New ProvidersDataSet(My.Settings.DataFolder & "\providers.dat", "YOUR_PROVIDERS_PASSWORD")
+        mProvData.LoadProviders()
+        LoadProvidersTree()
+    End Sub
+
+    ''' <summary>
+    ''' Settings returns OK only when a new data folder was chosen; its providers then fill the tree.
+    ''' </summary>
+    Private Sub ShowSettings()
+        Dim SettingsForm As New Settings
+        If SettingsForm.ShowDialog() = DialogResult.OK Then
+            OpenProviders()
+            Me.SetMenus()
+        End If
     End Sub
 End Class

@@ -95,8 +95,8 @@ Public Class ParseDataEntryFile
     Public Sub ParseFilename(ByVal FullFilename As String)
         Dim i As Short
 
-        ' The path must contain a backslash; with none, i is -1 and the Folder Substring throws.
-        i = FullFilename.LastIndexOf("\")
+        ' The path must contain a backslash or slash; with none, i is -1 and the Folder Substring throws.
+        i = FullFilename.LastIndexOfAny("\/")
 
         mFilename = FullFilename.Substring(i + 1, FullFilename.Length - i - 1)
         mFolder = FullFilename.Substring(0, i)
