@@ -119,3 +119,113 @@ Public Class DataEntryTests
     End Sub
 
 End Class
+
+''' <summary>
+''' The program's windows as a user drives them: the first-start wizard and the main window's
+''' tree, toolbar, provider import and settings.
+''' </summary>
+Public Class MainWindowTests
+
+    Private Shared Sub Press(ByVal Parent As Control, ByVal Text As String)
+        AllControls(Parent).OfType(Of Button).First(Function(b) b.Text = Text AndAlso b.Visible).PerformClick()
+    End Sub
+
+    Private Shared Sub ClickItem(ByVal f As Form, ByVal Caption As String)
+        AllControls(f).OfType(Of ToolStrip).SelectMany(Function(s) s.Items.Cast(Of ToolStripItem)).First(Function(i) i.Text = Caption).PerformClick()
+    End Sub
+
+    Private Shared Function NodeTexts(ByVal f As Form2) As String()
+        Return f.trlFiles.Nodes.Cast(Of TreeNode).SelectMany(Function(n) {n.Text}.Concat(n.Nodes.Cast(Of TreeNode).Select(Function(c) "  " & c.Text))).ToArray
+    End Function
+
+    <Fact>
+    Public Sub FirstStartWizardSetsUpTheDataFolder()
+        Dim folder As String = Path.Combine(NewFolder(), "UB04 Data Entry")
+        Dim dep As String = DataEntryTests.MakeProviderFile(5, "Hill Hospital")
+        Using w As New Welcome
+            w.Show()
+            Press(w.Wizard, "&Next >")
+            Press(w.Wizard, "&Next >")
+            Assert.True(w.lblInvalidDataFolder.Visible)
+            w.radCreate.Checked = True
+            w.edtDefineFolder.EditValue = folder
+            Press(w.Wizard, "&Next >")
+            w.chkImport.Checked = True
+            w.edtImport.EditValue = dep & ".missing"
+            Press(w.Wizard, "&Next >")
+            Assert.True(w.lblInvalidImport.Visible)
+            w.edtImport.EditValue = dep
+            Press(w.Wizard, "&Next >")
+            Assert.Equal("Create folder " & folder, w.ilbSettings.Items(0).Value)
+            Assert.Equal("Create Providers database file", w.ilbSettings.Items(2).Value)
+            Press(w.Wizard, "&Apply")
+            Assert.Equal({1, 1, 1, 1}, Enumerable.Range(0, 4).Select(Function(i) w.ilbSettings.Items(i).ImageIndex))
+            Press(w.Wizard, "&Finish")
+            Assert.False(w.Visible)
+        End Using
+        Assert.Equal(folder, DataEntry.My.MySettings.Default.DataFolder)
+        Using f As New Form2
+            f.Show()
+            Assert.Equal({"Hill Hospital - Inpatient"}, NodeTexts(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainWindowListsMonthsNewestFirstAndToolbarFollowsTheFocus()
+        Dim folder As String = DataEntryTests.NewDataFolder()
+        Dim p As New ProvidersDataSet(Path.Combine(folder, "providers.dat"), "")
+        p.LoadProviders()
+        p.Import(DataEntryTests.MakeProviderFile(3, "North Clinic", True))
+        For Each m As String In {"(003)-202401-IP.dat", "(003)-202403-IP.dat", "(003)-202402-AS.dat", "(004)-202402-IP.dat"}
+            File.Copy("InpatientTemplate.dat", Path.Combine(folder, m))
+        Next
+        Using f As New Form2
+            f.Show()
+            Assert.Equal({"North Clinic - ASC", "  2024 February", "North Clinic - Inpatient", "  2024 March", "  2024 January"}, NodeTexts(f))
+            f.trlFiles.FocusedNode = f.trlFiles.Nodes(1)
+            Assert.True(f.butFileAdd.Enabled)
+            Assert.False(f.butFileOpen.Enabled)
+            Assert.False(f.butFileExport.Enabled)
+            f.trlFiles.FocusedNode = f.trlFiles.Nodes(1).Nodes(1)
+            Assert.True(f.butFileOpen.Enabled)
+            Assert.True(f.butFileExport.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ImportAddsNewProviderNodesAndRenamesKnownOnes()
+        DataEntryTests.NewDataFolder()
+        Using f As New Form2
+            f.Show()
+            Assert.Equal(1, CountMessageBoxes(Sub() ClickItem(f, "Import Provider File"), DataEntryTests.MakeProviderFile(8, "Bay Clinic")))
+            Assert.Equal({"Bay Clinic - Inpatient"}, NodeTexts(f))
+            CountMessageBoxes(Sub() ClickItem(f, "Import Provider File"), DataEntryTests.MakeProviderFile(8, "Bay Clinic North"))
+            Assert.Equal({"Bay Clinic North - IP"}, NodeTexts(f))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SettingsWithAnotherFolderReloadsTheTree()
+        Dim other As String = DataEntryTests.NewDataFolder()
+        Dim p As New ProvidersDataSet(Path.Combine(other, "providers.dat"), "")
+        p.LoadProviders()
+        p.Import(DataEntryTests.MakeProviderFile(9, "Other Clinic"))
+        DataEntryTests.NewDataFolder()
+        Using f As New Form2
+            f.Show()
+            Assert.Empty(NodeTexts(f))
+            Dim t As New Timer With {.Interval = 50}
+            AddHandler t.Tick, Sub()
+                                   For Each s As Settings In Application.OpenForms.OfType(Of Settings).ToList()
+                                       DataEntry.My.MySettings.Default.DataFolder = other
+                                       s.DialogResult = DialogResult.OK
+                                   Next
+                               End Sub
+            t.Start()
+            ClickItem(f, "Settings")
+            t.Stop()
+            Assert.Equal({"Other Clinic - Inpatient"}, NodeTexts(f))
+        End Using
+    End Sub
+
+End Class

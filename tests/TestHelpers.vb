@@ -2,6 +2,8 @@
 ''' What several test classes share: a fresh temporary folder, a SQLite database made from SQL
 ''' text, and a run of code whose message boxes are closed as they appear.
 ''' </summary>
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 Public Module TestHelpers
 
     Public Function NewFolder() As String
@@ -21,14 +23,24 @@ Public Module TestHelpers
     End Sub
 
     ''' <summary>
-    ''' Runs Action on this thread and closes every message box it shows; returns their count.
+    ''' Runs Action on this thread and answers the dialogs it shows: a message box is closed, a
+    ''' file dialog gets FileName and Open. Returns the count of message boxes.
     ''' </summary>
-    Public Function CountMessageBoxes(ByVal Action As Action) As Integer
-        Dim n As Integer = 0
+    Public Function CountMessageBoxes(ByVal Action As Action, Optional ByVal FileName As String = Nothing) As Integer
+        Dim closed As New List(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                   If f.GetType.Name.Contains("MessageBox") Then n += 1 : f.Close()
+                                   If f.GetType.Name.Contains("MessageBox") Then
+                                       If Not closed.Contains(f) Then closed.Add(f)
+                                       f.Close()
+                                   ElseIf FileName IsNot Nothing Then
+                                       Dim name As ComboBox = AllControls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
+                                       If name Is Nothing Then Continue For
+                                       name.Text = FileName
+                                       FileName = Nothing
+                                       AllControls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
+                                   End If
                                Next
                            End Sub
         t.Start()
@@ -38,7 +50,11 @@ Public Module TestHelpers
             t.Stop()
             t.Dispose()
         End Try
-        Return n
+        Return closed.Count
+    End Function
+
+    Public Function AllControls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(AllControls(c)))
     End Function
 
 End Module
