@@ -24,16 +24,17 @@ Public Module TestHelpers
 
     ''' <summary>
     ''' Runs Action on this thread and answers the dialogs it shows: a message box is closed, a
-    ''' file dialog gets FileName and Open. Returns the count of message boxes.
+    ''' file dialog gets FileName and Open. Returns the count of message boxes. With Answer, a message
+    ''' box is answered with that button instead.
     ''' </summary>
-    Public Function CountMessageBoxes(ByVal Action As Action, Optional ByVal FileName As String = Nothing) As Integer
+    Public Function CountMessageBoxes(ByVal Action As Action, Optional ByVal FileName As String = Nothing, Optional ByVal Answer As DialogResult = DialogResult.None) As Integer
         Dim closed As New List(Of Form)
         Dim t As New Timer With {.Interval = 50}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                    If f.GetType.Name.Contains("MessageBox") Then
                                        If Not closed.Contains(f) Then closed.Add(f)
-                                       f.Close()
+                                       If Answer = DialogResult.None Then f.Close() Else f.DialogResult = Answer
                                    ElseIf FileName IsNot Nothing Then
                                        Dim name As ComboBox = AllControls(f).OfType(Of ComboBox).FirstOrDefault(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown)
                                        If name Is Nothing Then Continue For
