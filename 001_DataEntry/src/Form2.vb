@@ -433,9 +433,9 @@ Partial Public Class Form2
         If mRecords IsNot Nothing Then
             Dim SuppressKey As Boolean = False
             If e.Control Then
-                ' For letter keys KeyValue is the upper-case character code, so Ctrl+S matches
+                ' For letter keys KeyCode is the upper-case character code, so Ctrl+S matches
                 ' with or without Shift.
-                Select Case Chr(e.KeyValue)
+                Select Case Chr(e.KeyCode)
                     Case "S"
                         mRecords.ShortKey(EntryRecord.ShortKeys.Save)
                         SuppressKey = True
