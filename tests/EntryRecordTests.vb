@@ -91,6 +91,31 @@ Public Class EntryRecordTests
     End Function
 
     <Fact>
+    Public Sub StartNewMonthFileFromTheTemplateAndOpenIt()
+        Dim folder As String = DataEntryTests.NewDataFolder()
+        Assert.True(New EntryDataSet("").StartNewFile(7, "General Hospital", EntryDataSet.DataProject.Inpatient, 2024, 1))
+        Dim popup As New StartNew(7, EntryDataSet.DataProject.Inpatient)
+        popup.nudYear.EditValue = 2024
+        Assert.Equal({False, True}, popup.radgrpMonth.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.RadioGroupItem).Take(2).Select(Function(i) i.Enabled))
+        popup.radgrpMonth.EditValue = 2S
+        Dim ed As New EntryDataSet("")
+        Assert.True(ed.StartNewFile(7, "General Hospital", EntryDataSet.DataProject.Inpatient, popup.Year, popup.Month))
+        Assert.True(File.Exists(Path.Combine(folder, "(007)-202402-IP.dat")))
+        Assert.Equal(1, CountMessageBoxes(Sub() Assert.False(New EntryDataSet("").StartNewFile(7, "General Hospital", EntryDataSet.DataProject.Inpatient, 2024, 2))))
+
+        Dim recs As New EntryRecords
+        mForm.Controls.Add(recs)
+        mForm.Show()
+        recs.LoadRecords(ed, RefData)
+        Assert.Equal("General Hospital - Inpatient - February 2024", recs.lblTitle.Text)
+        Assert.Equal("0/0", recs.lblRecords.Text)
+        recs.btnNew.PerformClick()
+        recs.Record.txtPCN.EditValue = "P1"
+        recs.btnSave.PerformClick()
+        Assert.Equal("1/1", recs.lblRecords.Text)
+    End Sub
+
+    <Fact>
     Public Sub OpenFileShowsTitleListAndMovesThroughIt()
         Dim recs As EntryRecords = Open(MonthFile(EntryDataSet.DataProject.Inpatient, 2016, 3, "Avery", "Baker", "Cole"))
         Assert.Equal("General Hospital - Inpatient - March 2016", recs.lblTitle.Text)

@@ -61,7 +61,13 @@ Partial Public Class EntryRecord
         ShowEditors(mProject = ProjectType.ASC, nudDayOfService, lblMonth, lblYear)
         ShowEditors(mProject <> ProjectType.ASC, txtMedRecNum, dtpBegin, dtpEnd, dtpAdmissionDate, txtAdmitDiag, txtMS, txtRace, chkCopyDates)
         ShowEditors(True, txtAdmitHour, txtAccidentSt)
-        grpProcs.Visible = mProject = ProjectType.Inpatient
+        If mProject = ProjectType.Inpatient Then
+            ' The procedures share the diagnoses' panel, below them.
+            grpProcs.Dock = DockStyle.Bottom
+            panDiagsProcs.Controls.Add(grpProcs)
+            grpProcs.Visible = True
+            grpProcs.Enabled = True
+        End If
         lblMonth.Text = mMonth.ToString("00") & "/"
         lblYear.Text = "/" & mYear
         nudDayOfService.Properties.MaxValue = Date.DaysInMonth(mYear, mMonth)

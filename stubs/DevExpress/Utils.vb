@@ -238,6 +238,8 @@ Namespace DevExpress.Utils
                 AddHandler mClose.Click, Sub(s, e) HidePopup()
                 Controls.Add(mClose)
             End If
+            ' It opens over its owner control.
+            If OwnerControl IsNot Nothing AndAlso Parent IsNot Nothing Then Location = Parent.PointToClient(OwnerControl.PointToScreen(Point.Empty))
             Visible = True
             BringToFront()
         End Sub
