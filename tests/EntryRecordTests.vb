@@ -48,28 +48,6 @@ Public Class EntryRecordTests
     End Sub
 
     ''' <summary>
-    ''' Runs Action and answers Yes to each message box it shows; returns their count.
-    ''' </summary>
-    Private Shared Function AnswerYes(ByVal Action As Action) As Integer
-        Dim n As Integer = 0
-        Dim t As New Timer With {.Interval = 50}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.GetType.Name.Contains("MessageBox")).ToList()
-                                   n += 1
-                                   f.Controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Yes").PerformClick()
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Action()
-        Finally
-            t.Stop()
-            t.Dispose()
-        End Try
-        Return n
-    End Function
-
-    ''' <summary>
     ''' The visit saved under ID, as a fresh open of the file reads it.
     ''' </summary>
     Private Shared Function Saved(ByVal Filename As String, ByVal ID As Guid) As EntryDataSet
@@ -231,7 +209,7 @@ Public Class EntryRecordTests
     Public Sub DeleteAfterTheQuestionUpdatesListAndCount()
         Dim f As String = MonthFile(EntryDataSet.DataProject.Inpatient, 2016, 3, "Avery", "Baker")
         Dim recs As EntryRecords = Open(f)
-        Assert.Equal(1, AnswerYes(Sub() recs.btnDelete.PerformClick()))
+        Assert.Equal(1, CountMessageBoxes(Sub() recs.btnDelete.PerformClick(), Answer:=DialogResult.Yes))
         Assert.Equal("0/1", recs.lblRecords.Text)
         Assert.False(recs.Record.grpPatientInfo.Enabled)
         Dim ed As New EntryDataSet(f, "")
@@ -321,7 +299,7 @@ Public Class EntryRecordTests
         recs.ShortKey(EntryRecord.ShortKeys.TabToDiags)
         Application.DoEvents()
         r.gvwDiags.FocusedRowHandle = 1
-        Assert.Equal(1, AnswerYes(Sub() r.btnDeleteDiags.PerformClick()))
+        Assert.Equal(1, CountMessageBoxes(Sub() r.btnDeleteDiags.PerformClick(), Answer:=DialogResult.Yes))
         Assert.Equal("A41.9 J18.9 I10", Column(diags, "DiagnosisCode", "DiagnosisOrder"))
         Assert.Equal("1 2 3", Column(diags, "DiagnosisOrder", "DiagnosisOrder"))
         recs.btnSave.PerformClick()
