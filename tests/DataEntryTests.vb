@@ -7,11 +7,12 @@ Imports DataEntry
 Public Class DataEntryTests
 
     ''' <summary>
-    ''' A data folder holding providers.dat made from the shipped SQL; My.Settings points at it.
+    ''' A data folder holding a copy of the built providers.dat, as Welcome copies it; My.Settings
+    ''' points at it.
     ''' </summary>
     Friend Shared Function NewDataFolder() As String
         Dim f As String = NewFolder()
-        MakeDatabase(Path.Combine(f, "providers.dat"), File.ReadAllText("Providers.sql"))
+        File.Copy("providers.dat", Path.Combine(f, "providers.dat"))
         DataEntry.My.MySettings.Default.DataFolder = f
         Return f
     End Function
