@@ -306,4 +306,63 @@ Public Class EntryRecordTests
         Assert.Equal("A41.9 J18.9 I10", Column(Saved(f, r.VisitRow("ID")).DiagnosesDataTable, "DiagnosisCode", "DiagnosisOrder"))
     End Sub
 
+    ''' <summary>
+    ''' Guards the lookup cells of the grids: a saved visit, reopened, its grids entered and left,
+    ''' is saved unchanged (opening a cell's list must not post its first item).
+    ''' </summary>
+    <Fact>
+    Public Sub ReopenedVisitWhoseGridsAreEnteredAndLeftIsSavedUnchanged()
+        Dim f As String = MonthFile(EntryDataSet.DataProject.Inpatient, 2016, 3)
+        Dim recs As EntryRecords = Open(f)
+        Dim r As EntryRecord = recs.Record
+        recs.btnNew.PerformClick()
+        r.txtPCN.EditValue = "P1"
+        For Each code In {"0250", "0300", "0360"}
+            AddGridRow(r.gvwRevs, "RevenueCode", code)
+        Next
+        AddGridRow(r.gvwDiags, "DiagnosisCode", "E11.9")
+        AddGridRow(r.gvwProcs, "ProcedureCode", "30233N1")
+        recs.btnSave.PerformClick()
+        Dim id As Guid = r.VisitRow("ID")
+
+        recs = Open(f)
+        r = recs.Record
+        For Each g In {r.grdRevs, r.grdDiags, r.grdProcs}
+            g.Focus()
+            Dim lookup As Integer = g.Columns.OfType(Of DataGridViewComboBoxColumn).First.Index
+            For row As Integer = 0 To g.RowCount - 1
+                g.CurrentCell = g(lookup, row)
+                g.BeginEdit(True)
+                Application.DoEvents()
+            Next
+        Next
+        r.txtCity.Focus()
+        Dim wait As Date = Now.AddSeconds(1)
+        While Now < wait
+            Application.DoEvents()
+        End While
+        Assert.False(r.Changed)
+        recs.btnSave.PerformClick()
+        Dim ed As EntryDataSet = Saved(f, id)
+        Assert.Equal("0250 0300 0360", Column(ed.RevenueDataTable, "RevenueCode", "RevenueCode"))
+        Assert.Equal("E11.9", Column(ed.DiagnosesDataTable, "DiagnosisCode"))
+        Assert.Equal("30233N1", Column(ed.ProcedureDataTable, "ProcedureCode"))
+    End Sub
+
+    ''' <summary>
+    ''' Ctrl+Tab in any grid ends the record: Save gets the focus. The key is handed to the grid as
+    ''' the form hands it on (SendKeys reaches no window under Xvfb).
+    ''' </summary>
+    <Fact>
+    Public Sub CtrlTabInAGridEndsTheRecord()
+        Dim recs As EntryRecords = Open(MonthFile(EntryDataSet.DataProject.Inpatient, 2016, 3, "Avery"))
+        recs.Record.txtCity.EditValue = "Dallas"
+        Dim dialogKey = GetType(Control).GetMethod("ProcessDialogKey", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each g In {recs.Record.grdRevs, recs.Record.grdDiags, recs.Record.grdProcs}
+            g.Focus()
+            Assert.True(dialogKey.Invoke(g, {Keys.Control Or Keys.Tab}))
+            Assert.True(recs.btnSave.Focused)
+        Next
+    End Sub
+
 End Class

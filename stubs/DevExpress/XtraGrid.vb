@@ -36,6 +36,17 @@ Namespace DevExpress.XtraGrid
             AddHandler DataError, Sub(s, e) e.ThrowException = False
         End Sub
 
+        ''' <summary>Ctrl+Tab, which the grid would take to leave itself, goes to the view's KeyDown first.</summary>
+        Protected Overrides Function ProcessDialogKey(keyData As Keys) As Boolean
+            Dim view = TryCast(mView, GridView)
+            If keyData = (Keys.Control Or Keys.Tab) AndAlso view IsNot Nothing Then
+                Dim e As New KeyEventArgs(keyData)
+                view.DialogKey(e)
+                If e.Handled Then Return True
+            End If
+            Return MyBase.ProcessDialogKey(keyData)
+        End Function
+
         Public Property MainView As BaseView
             Get
                 Return mView
@@ -265,13 +276,20 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler grid.CellValueNeeded, Sub(s, e) e.Value = GetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex))
             AddHandler grid.CellValuePushed, AddressOf CellPushed
             AddHandler grid.RowLeave, Sub(s, e) If e.RowIndex = mRows.Count Then grid.BeginInvoke(New MethodInvoker(AddressOf RowLeft))
-            AddHandler grid.CurrentCellDirtyStateChanged, Sub() If TypeOf grid.CurrentCell Is DataGridViewComboBoxCell Then grid.CommitEdit(DataGridViewDataErrorContexts.Commit)
             AddHandler grid.KeyDown, Sub(s, e) RaiseEvent KeyDown(Me, e)
             AddHandler grid.Enter, Sub(s, e) If Not mInside Then mInside = True : RaiseEvent GotFocus(Me, e)
             AddHandler grid.LostFocus, AddressOf CheckLeft
             AddHandler grid.EditingControlShowing, Sub(s, e)
                                                        RemoveHandler e.Control.LostFocus, AddressOf CheckLeft
                                                        AddHandler e.Control.LostFocus, AddressOf CheckLeft
+                                                       Dim list = TryCast(e.Control, ComboBox)
+                                                       If list Is Nothing Then Return
+                                                       list.SelectedIndex = -1
+                                                       list.SelectedIndex = -1 ' twice: the first is undone by the list's binding
+                                                       Dim value = grid.CurrentCell.Value
+                                                       If value IsNot Nothing AndAlso Not IsDBNull(value) Then list.SelectedValue = value
+                                                       RemoveHandler list.SelectionChangeCommitted, AddressOf Picked
+                                                       AddHandler list.SelectionChangeCommitted, AddressOf Picked
                                                    End Sub
         End Sub
 
@@ -292,7 +310,22 @@ Namespace DevExpress.XtraGrid.Views.Grid
             RaiseEvent LostFocus(Me, EventArgs.Empty)
         End Sub
 
+        Friend Sub DialogKey(e As KeyEventArgs)
+            RaiseEvent KeyDown(Me, e)
+        End Sub
+
+        ''' <summary>A value picked in a lookup cell's list is posted at once.</summary>
+        Private Sub Picked(sender As Object, e As EventArgs)
+            GridControl.CommitEdit(DataGridViewDataErrorContexts.Commit)
+        End Sub
+
+        ''' <summary>
+        ''' Posts an edited cell. Mono posts every cell whose editor was open, so a value equal to
+        ''' the cell's own is not posted.
+        ''' </summary>
         Private Sub CellPushed(sender As Object, e As DataGridViewCellValueEventArgs)
+            Dim value = If(e.Value Is Nothing OrElse (TypeOf e.Value Is String AndAlso CStr(e.Value) = ""), DBNull.Value, e.Value)
+            If value.Equals(If(GetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex)), DBNull.Value)) Then Return
             mPushing = True
             Try
                 SetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex), e.Value)
