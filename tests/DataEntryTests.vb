@@ -172,6 +172,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub WizardSummaryNamesTheExistingFolder()
+        Dim folder As String = NewFolder()
+        Using w As New Welcome
+            w.Show()
+            Press(w.Wizard, "&Next >")
+            w.radExisting.Checked = True
+            w.edtExistingFolder.EditValue = folder
+            Press(w.Wizard, "&Next >")
+            Press(w.Wizard, "&Next >")
+            Assert.Equal("Set database folder " & folder, w.ilbSettings.Items(0).Value)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub MainWindowListsMonthsNewestFirstAndToolbarFollowsTheFocus()
         Dim folder As String = DataEntryTests.NewDataFolder()
         Dim p As New ProvidersDataSet(Path.Combine(folder, "providers.dat"), "")

@@ -76,6 +76,17 @@ Public Class DatabaseToolsTests
     End Sub
 
     <Fact>
+    Public Sub QuotedTextKeepsItsAmpersandAndPlus()
+        Dim cnn As DataConnection = FileConnection()
+        Dim ds As New DataSet
+        Dim da As New DataAdapter(cnn.Client)
+        DBTools.LoadData(cnn, ds, da, "Items", "Items", "ID").Rows.Add(4, "Tom & Jerry + Co", 1, 2014)
+        da.Update(ds, "Items")
+        Dim found As DataTable = DBTools.LoadDataSelectOnly(cnn, New DataSet, New DataAdapter(cnn.Client), "Items", "Items", "Name & ', ' & [Year] AS Label", "Name = 'Tom & Jerry + Co'")
+        Assert.Equal({"Tom & Jerry + Co, 2014"}, found.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Label"))))
+    End Sub
+
+    <Fact>
     Public Sub MadeStatementsQuoteReservedNamesAndLeaveOutIdentity()
         Dim cnn As DataConnection = FileConnection()
         Dim cmd As DataCommand = cnn.CreateCommand()

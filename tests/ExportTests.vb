@@ -234,6 +234,7 @@ Public Class ExportTests
         d.VisitDataTable.Rows.Add(v)
         d.RevenueDataTable.Rows.Add(Nothing, v("ID"), 1, "0120", Nothing, 1500.25, "99999", #3/2/2024#, 8, 12004, 0)
         d.RevenueDataTable.Rows.Add(Nothing, v("ID"), 2, "0450", Nothing, Nothing, "99283", Nothing, Nothing, Nothing, Nothing)
+        d.RevenueDataTable.Rows.Add(Nothing, v("ID"), 3, "0510", Nothing, 12.5, Nothing, Nothing, Nothing, Nothing, Nothing)
         d.UpdateRecord()
         AddVisit(d, "PCN-B", 0, 0)
         Dim lines() As String = Nothing
@@ -241,7 +242,8 @@ Public Class ExportTests
         At(lines(0), 199, "PCN-A ", 219, "MRN1 ", 243, "111", 261, "03/01/202403/09/2024", 288, "123456789Ann", 317, "QLee ",
            436, "12/31/1950", 449, "03/01/202407", 463, "13", 3528, "0", 3690, "R079 ", 3865, "1234567893 ", 4065, "MC",
            1039, "0120", 1039 + 28, "150025 ", 1039 + 42, "03/02/2024      8  1200400      000",
-           1118, "0450", 1118 + 28, "99283", 1118 + 42, "                        ", 2781, "  1200400      000")
+           1118, "0450", 1118 + 28, "99283", 1118 + 42, "                        ", 2781, "  1200400      000",
+           1197, "0510", 1197 + 28, "1250 ")
         ' A visit without dates or hours leaves their places blank.
         At(lines(1), 261, Space(20), 436, Space(10), 449, Space(12), 463, "  ")
     End Sub

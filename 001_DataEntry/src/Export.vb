@@ -117,9 +117,9 @@ Public Class Export
     Private Sub MakeRevs(ByRef strLine As String, ByVal ChargeRow As DataRow, ByVal x As Int16, ByRef TotalCharges As Double, ByRef TotalNonCharges As Double)
         Mid(strLine, x) = ChargeRow.Item("RevenueCode") & String.Empty
         If ChargeRow.Item("Rate") IsNot DBNull.Value AndAlso ChargeRow.Item("Rate").ToString.Trim.Length > 0 Then
-            ' The decimal point is removed from the rate, so "12.50" becomes "1250". CPT is used
-            ' only when there is no rate.
-            Mid(strLine, x + 28) = (ChargeRow.Item("Rate") & String.Empty).ToString.Replace(".", "")
+            ' The rate is written with two decimals and the point removed, so 12.5 becomes "1250".
+            ' CPT is used only when there is no rate.
+            Mid(strLine, x + 28) = Format(ChargeRow.Item("Rate"), "0.00").Replace(".", "")
         ElseIf ChargeRow.Item("CPT") IsNot DBNull.Value AndAlso ChargeRow.Item("CPT").ToString.Trim.Length > 0 Then
             Mid(strLine, x + 28) = ChargeRow.Item("CPT") & String.Empty
         End If

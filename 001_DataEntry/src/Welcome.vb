@@ -21,7 +21,7 @@ Public Class Welcome
         If mCreateFolder Then
             idx = ilbSettings.Items.Add("Create folder " & edtDefineFolder.Text, 0)
         Else
-            idx = ilbSettings.Items.Add("Set database folder " & edtDefineFolder.Text, 0)
+            idx = ilbSettings.Items.Add("Set database folder " & If(radCreate.Checked, edtDefineFolder.Text, edtExistingFolder.Text), 0)
         End If
         mFolderIndex = idx
 

@@ -145,14 +145,20 @@ Namespace DatabaseEngine
 
         ''' <summary>
         ''' Keeps the given SQL and reads what Jet and T-SQL say and SQLite does not: {guid}
-        ''' literals, Jet's &amp; (joins text, Null read as empty) and + beside a quoted text.
+        ''' literals, Jet's &amp; (joins text, Null read as empty) and + beside a quoted text. Quoted
+        ''' text is set aside first (as '0', '1' ...) and put back as written.
         ''' </summary>
         Friend Shared Function Translate(ByVal Sql As String) As String
             Const Operand As String = "(?:\w+\((?:[^()]|\([^()]*\))*\)|'[^']*'|\w+)"
+            Dim Quoted As New List(Of String)
+            Sql = Text.RegularExpressions.Regex.Replace(Sql, "'[^']*'", Function(m)
+                                                                             Quoted.Add(m.Value)
+                                                                             Return "'" & (Quoted.Count - 1) & "'"
+                                                                         End Function)
             Sql = Text.RegularExpressions.Regex.Replace(Sql, "\{([0-9A-Fa-f-]{36})\}", "'$1'")
             Sql = Text.RegularExpressions.Regex.Replace(Sql, "\s\+\s(?=')|(?<=')\s\+\s", " || ")
             Sql = Text.RegularExpressions.Regex.Replace(Sql, "(?<=&\s*)" & Operand & "|" & Operand & "(?=\s*&)", "IFNULL($0,'')")
-            Return Sql.Replace(" & ", " || ")
+            Return Text.RegularExpressions.Regex.Replace(Sql.Replace(" & ", " || "), "'(\d+)'", Function(m) Quoted(CInt(m.Groups(1).Value)))
         End Function
 
         Private Function Lite() As Global.Mono.Data.Sqlite.SqliteCommand
