@@ -324,8 +324,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         ''' the cell's own is not posted.
         ''' </summary>
         Private Sub CellPushed(sender As Object, e As DataGridViewCellValueEventArgs)
-            Dim value = If(e.Value Is Nothing OrElse (TypeOf e.Value Is String AndAlso CStr(e.Value) = ""), DBNull.Value, e.Value)
-            If value.Equals(If(GetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex)), DBNull.Value)) Then Return
+            If Stored(e.Value).Equals(If(GetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex)), DBNull.Value)) Then Return
             mPushing = True
             Try
                 SetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex), e.Value)
@@ -437,12 +436,17 @@ Namespace DevExpress.XtraGrid.Views.Grid
             Return If(row Is Nothing OrElse Not row.Table.Columns.Contains(FieldOf(column)), Nothing, row(FieldOf(column)))
         End Function
 
+        ''' <summary>A value as the table keeps it: Nothing and "" are DBNull.</summary>
+        Private Shared Function Stored(value As Object) As Object
+            Return If(value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = ""), DBNull.Value, value)
+        End Function
+
         ''' <summary>Sets a cell (starting a new row on the new-item row) and raises CellValueChanged.</summary>
         Public Sub SetRowCellValue(rowHandle As Integer, column As Object, value As Object)
             If rowHandle = GridControl.NewItemRowHandle Then StartNewRow()
             Dim row = GetDataRow(rowHandle)
             If row Is Nothing Then Return
-            row(FieldOf(column)) = If(value Is Nothing OrElse (TypeOf value Is String AndAlso CStr(value) = ""), DBNull.Value, value)
+            row(FieldOf(column)) = Stored(value)
             GridControl.Invalidate()
             RaiseEvent CellValueChanged(Me, New CellValueChangedEventArgs(rowHandle, If(TypeOf column Is GridColumn, column, Columns(CStr(column))), value))
         End Sub
