@@ -365,4 +365,32 @@ Public Class EntryRecordTests
         Next
     End Sub
 
+    ''' <summary>
+    ''' The Delete key in a grid, answered Yes, deletes the selected row through the record's code
+    ''' alone: the grid keeps its new-item row, and a diagnosis keyed there next is saved.
+    ''' </summary>
+    <Fact>
+    Public Sub DeleteKeyInAGridKeepsTheNewItemRow()
+        Dim f As String = MonthFile(EntryDataSet.DataProject.Inpatient, 2016, 3)
+        Dim recs As EntryRecords = Open(f)
+        Dim r As EntryRecord = recs.Record
+        recs.btnNew.PerformClick()
+        For Each code In {"A41.9", "E11.9", "O80"}
+            AddGridRow(r.gvwDiags, "DiagnosisCode", code)
+        Next
+        Dim g = r.grdDiags
+        g.Focus()
+        r.gvwDiags.FocusedRowHandle = 2
+        g.Rows(2).Selected = True
+        Dim keyDown = GetType(DataGridView).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Assert.Equal(1, CountMessageBoxes(Sub() keyDown.Invoke(g, {New KeyEventArgs(Keys.Delete)}), Answer:=DialogResult.Yes))
+        Assert.Equal(3, g.RowCount)
+        Dim lookup As Integer = g.Columns.OfType(Of DataGridViewComboBoxColumn).First.Index
+        g.CurrentCell = g(lookup, 2)
+        g(lookup, 2).Value = "I10"
+        r.gvwDiags.UpdateCurrentRow()
+        recs.btnSave.PerformClick()
+        Assert.Equal("A41.9 E11.9 I10", Column(Saved(f, r.VisitRow("ID")).DiagnosesDataTable, "DiagnosisCode", "DiagnosisOrder"))
+    End Sub
+
 End Class

@@ -273,6 +273,7 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Protected Overrides Sub Attach(grid As GridControl)
             grid.VirtualMode = True
             grid.AllowUserToAddRows = False
+            grid.AllowUserToDeleteRows = False ' the view's code deletes rows
             AddHandler grid.CellValueNeeded, Sub(s, e) e.Value = GetRowCellValue(Handle(e.RowIndex), ColumnAt(e.ColumnIndex))
             AddHandler grid.CellValuePushed, AddressOf CellPushed
             AddHandler grid.RowLeave, Sub(s, e) If e.RowIndex = mRows.Count Then grid.BeginInvoke(New MethodInvoker(AddressOf RowLeft))
