@@ -254,11 +254,10 @@ Namespace DevExpress.XtraGrid.Views.Grid
         Public ReadOnly Property OptionsSelection As New GridOptionsSelection
         Public ReadOnly Property OptionsView As New GridOptionsView
         Public Property NewItemRowText As String
-        Private mInside, mPushing As Boolean
+        Private mPushing As Boolean
         Private mTable As DataTable
         Private mRows As New List(Of DataRow)
         Private mNew As DataRow
-        Private WithEvents mWatch As New Timer With {.Interval = 200}
         Public Event CellValueChanged As EventHandler(Of CellValueChangedEventArgs)
         Public Event InitNewRow As EventHandler(Of InitNewRowEventArgs)
         Public Event KeyDown As KeyEventHandler
@@ -278,11 +277,13 @@ Namespace DevExpress.XtraGrid.Views.Grid
             AddHandler grid.CellValuePushed, AddressOf CellPushed
             AddHandler grid.RowLeave, Sub(s, e) If e.RowIndex = mRows.Count Then grid.BeginInvoke(New MethodInvoker(AddressOf RowLeft))
             AddHandler grid.KeyDown, Sub(s, e) RaiseEvent KeyDown(Me, e)
-            AddHandler grid.Enter, Sub(s, e) If Not mInside Then mInside = True : RaiseEvent GotFocus(Me, e)
-            AddHandler grid.LostFocus, AddressOf CheckLeft
+            ' Enter and Leave: focus moving into or out of the grid and its cell editor within the form
+            ' (a drop-down list or another window does not count). After the Welcome wizard has applied
+            ' its settings, Mono gives the grid no GotFocus or LostFocus for the rest of the run, but
+            ' Enter and Leave still come.
+            AddHandler grid.Enter, Sub(s, e) RaiseEvent GotFocus(Me, e)
+            AddHandler grid.Leave, Sub(s, e) RaiseEvent LostFocus(Me, e)
             AddHandler grid.EditingControlShowing, Sub(s, e)
-                                                       RemoveHandler e.Control.LostFocus, AddressOf CheckLeft
-                                                       AddHandler e.Control.LostFocus, AddressOf CheckLeft
                                                        Dim list = TryCast(e.Control, ComboBox)
                                                        If list Is Nothing Then Return
                                                        list.SelectedIndex = -1
@@ -292,23 +293,6 @@ Namespace DevExpress.XtraGrid.Views.Grid
                                                        RemoveHandler list.SelectionChangeCommitted, AddressOf Picked
                                                        AddHandler list.SelectionChangeCommitted, AddressOf Picked
                                                    End Sub
-        End Sub
-
-        ''' <summary>
-        ''' Watches, once the grid or its cell editor lost focus, until focus is back in the grid or on
-        ''' another control of the form (not a drop-down list or another window): then LostFocus.
-        ''' </summary>
-        Private Sub CheckLeft(sender As Object, e As EventArgs)
-            mWatch.Start()
-        End Sub
-
-        Private Sub Watch(sender As Object, e As EventArgs) Handles mWatch.Tick
-            Dim form = GridControl.FindForm
-            If form IsNot Nothing AndAlso Not form.ContainsFocus AndAlso mInside Then Return
-            mWatch.Stop()
-            If Not mInside OrElse GridControl.ContainsFocus Then Return
-            mInside = False
-            RaiseEvent LostFocus(Me, EventArgs.Empty)
         End Sub
 
         Friend Sub DialogKey(e As KeyEventArgs)
