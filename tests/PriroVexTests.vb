@@ -14,6 +14,9 @@ Public Class PriroVexTests
         Dim other As New KeyPair
         other.GenerateKeyPair()
         Assert.False(CryptTools.Verify("Pay 100", sig, other.PublicKey))
+        Dim rsa As New Security.Cryptography.RSACryptoServiceProvider
+        rsa.ImportCspBlob(Convert.FromBase64String(k.PublicKey))
+        Assert.Equal(2048, rsa.KeySize)
     End Sub
 
     <Fact>

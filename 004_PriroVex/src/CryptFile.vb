@@ -33,7 +33,7 @@ Public Class CryptFile
         Dim SessionBytes(23) As Byte
         RandomNumberGenerator.Create().GetBytes(SessionBytes)
         Dim Session As String = Convert.ToBase64String(SessionBytes)
-        Dim ac As New Crypto.AsymEnCrypt(Crypto.AsymCrypt.KeySize.b1024)
+        Dim ac As New Crypto.AsymEnCrypt(Crypto.AsymCrypt.KeySize.b2048)
         ac.GetKey(Crypto.AsymCrypt.KeyOwner.Owner, Crypto.AsymCrypt.KeyType.PublicKey, Crypto.AsymCrypt.KeyLocation.Member, mProfileRow.Item("Public"))
         Dim sc As New Crypto.SymEnCrypt(Crypto.SymCrypt.CryptoAlgorithm.TripleDES, CipherMode.CBC, PaddingMode.PKCS7, Crypto.SymCrypt.TripleDESKeySize.b192)
         sc.Key = Session

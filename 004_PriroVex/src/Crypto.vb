@@ -17,6 +17,7 @@ Namespace Crypto
     Public MustInherit Class AsymCrypt
         Public Enum KeySize
             b1024 = 1024
+            b2048 = 2048
         End Enum
         Public Enum KeyOwner
             Owner

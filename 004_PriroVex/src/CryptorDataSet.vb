@@ -63,7 +63,7 @@ Public Class CryptorDataSet
 
     Public Sub New(ByVal ServerName As String)
         mServer = ServerName
-        mcnn = New DataConnection(mServer, "Cryptor", "Kiosk", "<db-password>", 5)
+        mcnn = New DataConnection(mServer, "Cryptor", My.Settings.CryptorUser, My.Settings.CryptorPassword, 5)
         While mcnn.SQLConnecting
             System.Threading.Thread.Sleep(500)
         End While
@@ -77,7 +77,7 @@ Public Class CryptorDataSet
 
     Public Shared Function TestConnection(ByVal Server As String) As Boolean
         Try
-            Dim cnnTest As New DataConnection(Server, "Cryptor", "Kiosk", "<db-password>", 5)
+            Dim cnnTest As New DataConnection(Server, "Cryptor", My.Settings.CryptorUser, My.Settings.CryptorPassword, 5)
             While cnnTest.SQLConnecting
                 System.Threading.Thread.Sleep(500)
             End While
@@ -109,6 +109,7 @@ Public Class CryptorDataSet
         Dim da As New DataAdapter(cnn.Client)
         da.SelectCommand = cmdSrc
         da.Fill(ds, "Profiles")
+        cnn.Dispose()
         Dim dt As DataTable = ds.Tables("Profiles")
         Dim rowSrc As DataRow
         For Each rowSrc In dt.Rows

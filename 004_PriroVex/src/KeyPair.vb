@@ -105,7 +105,7 @@ Public Class KeyPair
     End Sub
 
     Public Sub GenerateKeyPair()
-        Dim ac As New Crypto.AsymEnCrypt(Crypto.AsymCrypt.KeySize.b1024)
+        Dim ac As New Crypto.AsymEnCrypt(Crypto.AsymCrypt.KeySize.b2048)
         PublicKey = ac.GetEncryptedKey(Crypto.AsymCrypt.KeyType.PublicKey)
         PrivateKey = ac.GetEncryptedKey(Crypto.AsymCrypt.KeyType.PrivateKey)
     End Sub
