@@ -41,6 +41,7 @@ Public Class DatabaseToolsTests
 
             Dim back As DataTable = Reload(cnn)
             Assert.Equal({"1 Alpha 5", "3 Gamma 99", "4 Delta 1"}, back.Rows.Cast(Of DataRow).Select(Function(r) r("ID") & " " & r("Name") & " " & r("Count")))
+            Assert.Null(cnn.CreateCommand().Parameters.Add(cnn.Client, "@Count", 3).Value)
         Next
     End Sub
 

@@ -141,8 +141,8 @@ Public Class DataParameter
   End Sub
   Public Sub New(ByVal DatabaseClient As DatabaseClient, ByVal name As String, ByVal dbType As Int32)
     mClient = DatabaseClient
-    If mClient.Client = DatabaseClient.dbClient.OLE Then moleParam = New System.Data.OleDb.OleDbParameter(name, dbType)
-    If mClient.Client = DatabaseClient.dbClient.SQL Then msqlParam = New System.Data.SqlClient.SqlParameter(name, dbType)
+    If mClient.Client = DatabaseClient.dbClient.OLE Then moleParam = New System.Data.OleDb.OleDbParameter(name, CType(dbType, System.Data.OleDb.OleDbType))
+    If mClient.Client = DatabaseClient.dbClient.SQL Then msqlParam = New System.Data.SqlClient.SqlParameter(name, CType(dbType, System.Data.SqlDbType))
   End Sub
   Public Sub New(ByVal DatabaseClient As DatabaseClient, ByVal name As String, ByVal dbType As Int32, ByVal size As Int32)
     mClient = DatabaseClient

@@ -157,6 +157,7 @@ Public Class DatabaseNavigator
 
     Private Sub btnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNew.Click
         C.BindingContext(DataSource).AddNew()
+        UpdateRecordLabel()
         ' Only NewRecord is raised here. RowChanged is not.
         OnNewRecord(New EventArgs)
     End Sub

@@ -37,6 +37,9 @@ Namespace Global.System.Data.OleDb
         Public Sub New(ByVal name As String, ByVal value As Object)
             MyBase.New(name, 0, "", value)
         End Sub
+        Public Sub New(ByVal name As String, ByVal dbType As OleDbType)
+            MyBase.New(name, 0, "", Nothing)
+        End Sub
         Public Sub New(ByVal name As String, ByVal dbType As OleDbType, ByVal size As Integer, Optional ByVal srcColumn As String = "")
             MyBase.New(name, size, srcColumn, Nothing)
         End Sub
