@@ -409,9 +409,8 @@ Public Class ReferrenceDataSet
         Catch ex As Exception
 			MessageBox.Show(ex.Message & vbNewLine & _
 				"At position: " & step1)
-			' Callers get a new exception with no message and no inner exception. The original
-			' message and the step reach only the message box.
-			Throw New Exception
+			' Callers get the original error as the inner exception, and the step in the message.
+			Throw New Exception(ex.Message & vbNewLine & "At position: " & step1, ex)
 
 		End Try
 	End Sub
