@@ -98,7 +98,7 @@ Public Class DataEntryTests
     Public Sub MissingXmlFileSaysSoAndGivesNothing()
         Dim x As New XMLImportExport(Nothing, Path.Combine(NewFolder(), "none.dep"))
         Dim ds As DataSet = Nothing
-        Assert.Equal(2, CountMessageBoxes(Sub() ds = x.FillFromXML()))
+        Assert.Equal(1, CountMessageBoxes(Sub() ds = x.FillFromXML()))
         Assert.Null(ds)
     End Sub
 
@@ -215,7 +215,7 @@ Public Class MainWindowTests
             Assert.Equal(1, CountMessageBoxes(Sub() ClickItem(f, "Import Provider File"), DataEntryTests.MakeProviderFile(8, "Bay Clinic")))
             Assert.Equal({"Bay Clinic - Inpatient"}, NodeTexts(f))
             CountMessageBoxes(Sub() ClickItem(f, "Import Provider File"), DataEntryTests.MakeProviderFile(8, "Bay Clinic North"))
-            Assert.Equal({"Bay Clinic North - IP"}, NodeTexts(f))
+            Assert.Equal({"Bay Clinic North - Inpatient"}, NodeTexts(f))
         End Using
     End Sub
 

@@ -73,7 +73,9 @@ Public Class EntryRecordTests
         Dim folder As String = DataEntryTests.NewDataFolder()
         Assert.True(New EntryDataSet("").StartNewFile(7, "General Hospital", EntryDataSet.DataProject.Inpatient, 2024, 1))
         Dim popup As New StartNew(7, EntryDataSet.DataProject.Inpatient)
+        popup.radgrpMonth.EditValue = 1S
         popup.nudYear.EditValue = 2024
+        Assert.False(popup.btnAdd.Enabled)
         Assert.Equal({False, True}, popup.radgrpMonth.Properties.Items.Cast(Of DevExpress.XtraEditors.Controls.RadioGroupItem).Take(2).Select(Function(i) i.Enabled))
         popup.radgrpMonth.EditValue = 2S
         Dim ed As New EntryDataSet("")

@@ -129,9 +129,11 @@ Public Class ExportTests
         Using f As Form2 = ShowForm2()
             Assert.Equal(1, Press(f, f.butFileExport, DialogResult.Yes))
             Assert.True(f.panExport.Visible And f.panUpload.Visible)
-            Assert.Equal({"Lake Clinic", "2", "3", folder}, {f.lblText.Text, f.lblRecords.Text, f.lblLines.Text, f.lblLink.Links(f.lblLink.Links.Count - 1).LinkData})
+            Assert.Equal({"Lake Clinic", "2", "3", folder}, {f.lblText.Text, f.lblRecords.Text, f.lblLines.Text, f.lblLink.Links(0).LinkData})
             Assert.Equal("File name: Lake Clinic - 2024-03 - IP.txt.Encrypted", f.lblFilename.Text)
             Assert.Equal(100, f.progExport.Position)
+            Assert.Equal(1, Press(f, f.butFileExport, DialogResult.Yes))
+            Assert.Equal(1, f.lblLink.Links.Count)
             f.btnClose.PerformClick()
             Assert.False(f.panExport.Visible)
         End Using
@@ -178,6 +180,8 @@ Public Class ExportTests
             Assert.Equal(0, Press(f, f.butFileOpen, DialogResult.None))
             Assert.False(f.butFileExport.Enabled)
             Assert.False(f.edtFile.Buttons(0).Enabled)
+            f.trlFiles.FocusedNode = f.trlFiles.Nodes(0)
+            Assert.False(f.butFileAdd.Enabled)
         End Using
     End Sub
 

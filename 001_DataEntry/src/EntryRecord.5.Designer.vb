@@ -212,7 +212,7 @@ Partial Class EntryRecord
         Me.flypanRevs.Controls.Add(Me.Label5)
         Me.flypanRevs.Controls.Add(Me.Label4)
         Me.flypanRevs.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.flypanRevs.FlyoutPanel = Me.flyHelpDiags
+        Me.flypanRevs.FlyoutPanel = Me.flyHelpRevs
         Me.flypanRevs.Location = New System.Drawing.Point(0, 30)
         Me.flypanRevs.LookAndFeel.SkinName = "Office 2010 Blue"
         Me.flypanRevs.LookAndFeel.UseDefaultLookAndFeel = False
@@ -333,7 +333,7 @@ Partial Class EntryRecord
         Me.flypanDiags.Controls.Add(Me.LabelControl2)
         Me.flypanDiags.Controls.Add(Me.Label8)
         Me.flypanDiags.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.flypanDiags.FlyoutPanel = Me.flyHelpRevs
+        Me.flypanDiags.FlyoutPanel = Me.flyHelpDiags
         Me.flypanDiags.Location = New System.Drawing.Point(0, 30)
         Me.flypanDiags.LookAndFeel.SkinName = "Office 2010 Blue"
         Me.flypanDiags.LookAndFeel.UseDefaultLookAndFeel = False

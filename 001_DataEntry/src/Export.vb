@@ -60,7 +60,7 @@ Public Class Export
     End Sub
     Public Sub Export()
         SetFilename()
-        Dim s As New StreamWriter(mtxtFilename)
+        Using s As New StreamWriter(mtxtFilename)
 
         ' The visit, charge and diagnosis tables must be loaded before the visit rows are read.
         mEntryData.LoadForExport()
@@ -96,6 +96,7 @@ Public Class Export
 
         s.Flush()
         s.Close()
+        End Using
     End Sub
     Private Sub SetFilename()
         ' Builds "<LongName> - <year>-<MM> - " with the month padded to two digits, for example 3
@@ -153,8 +154,9 @@ Public Class Export
 
     End Sub
     Private Sub MakeSummaryCharges(ByRef strLine As String, ByVal TotalCharges As Double, ByVal TotalNonCharges As Double)
-        ' Cents are cut to two digits, not rounded, so 12.345 is written as "     12" + "34".
-        Dim aSplit As String() = TotalCharges.ToString.Split(".")
+        ' The totals are rounded to whole cents first, since a sum of charges can come out just
+        ' below its exact value; any further digits would be cut off.
+        Dim aSplit As String() = Math.Round(TotalCharges, 2).ToString.Split(".")
         If aSplit.Length = 1 Then
             Mid(strLine, 2781) = aSplit(0).ToString.PadLeft(7, " ")
             If aSplit(0).Trim.Length > 0 Then Mid(strLine, 2781 + 7) = "00"
@@ -163,7 +165,7 @@ Public Class Export
             If aSplit(1).Length > 2 Then aSplit(1) = aSplit(1).Substring(0, 2)
             Mid(strLine, 2781 + 7) = aSplit(1).ToString.PadRight(2, "0")
         End If
-        aSplit = TotalNonCharges.ToString.Split(".")
+        aSplit = Math.Round(TotalNonCharges, 2).ToString.Split(".")
         If aSplit.Length = 1 Then
             Mid(strLine, 2781 + 9) = aSplit(0).ToString.PadLeft(7, " ")
             If aSplit(0).Trim.Length > 0 Then Mid(strLine, 2781 + 7 + 9) = "00"

@@ -134,7 +134,7 @@ Partial Public Class Form2
             If Node Is Nothing Then Return
             Tag = CType(Node.Tag, EntryNodeTag)
             Tag.LongName = Row.Item("LongName")
-            Node.SetValue(0, Tag.LongName & " - " & Tag.ProjectAbbrev)
+            Node.SetValue(0, Tag.LongName & " - " & Tag.Project.ToString)
         End If
 
     End Sub
@@ -352,8 +352,9 @@ Partial Public Class Form2
             Crypt.EncryptFile()
 
             ' Characters 0 to 3 of the link text become the clickable link, and its LinkData is
-            ' the output folder opened by lblLink_LinkClicked. Links pile up per export until
-            ' btnClose clears them.
+            ' the output folder opened by lblLink_LinkClicked. The link of an earlier export is
+            ' replaced, since two links may not cover the same characters.
+            lblLink.Links.Clear()
             lblLink.Links.Add(New LinkLabel.Link(0, 4, Folder))
             lblFilename.Text = "File name: <b>" & Filename & "</b>"
             panUpload.Visible = True
@@ -392,9 +393,9 @@ Partial Public Class Form2
             EnabledOpen = Tag.TagType = EntryNodeTag.EntryNodeTagType.FileNode
             EnabledExport = Tag.TagType = EntryNodeTag.EntryNodeTagType.FileNode
         End If
-        ' And binds tighter than Or, so this reads EnabledNew Or (EnabledExport And Not
-        ' EnabledNewFile): on a provider node Add stays enabled even while a file is open.
-        butFileAdd.Enabled = EnabledNew Or EnabledExport And Not EnabledNewFile
+        ' Add works on a provider or a file node, and like the other commands not while a file
+        ' is open.
+        butFileAdd.Enabled = (EnabledNew Or EnabledExport) And Not EnabledNewFile
         butFileOpen.Enabled = EnabledOpen And Not EnabledNewFile
         butFileExport.Enabled = EnabledExport And Not EnabledNewFile
         butFileImport.Enabled = Not EnabledNewFile

@@ -26,6 +26,7 @@ Public Class Settings
             ' with OK.
             DialogResult = DialogResult.OK
         End If
+        fbd.Dispose()
     End Sub
 
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click

@@ -66,6 +66,8 @@ Public Class StartNew
             ' A month is disabled when a data file for it already exists.
             rgi.Enabled = Not mMonths.Contains(rgi.Value)
         Next rgi
+        ' A picked month that is now disabled is unpicked, which turns Add off.
+        If mMonths.Contains(Month) Then radgrpMonth.EditValue = -1
 
     End Sub
 

@@ -68,6 +68,7 @@ Public Class XMLImportExport
     Public Function FillFromXML(Optional ReadSchemaOnly As Boolean = False) As DataSet
         If Not File.Exists(mFilename) Then
             MessageBox.Show(mFilename & " does not exist.", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+            Return Nothing
         End If
         Dim retval As Boolean = True
         ' Replaces any previous data set, so earlier contents are discarded even if the read
@@ -88,6 +89,7 @@ Public Class XMLImportExport
     Public Function Import() As DataSet
         If Not File.Exists(mFilename) Then
             MessageBox.Show(mFilename & " does not exist.", "File not found", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
+            Return Nothing
         End If
         mds = New DataSet
         If Not ReadXML() Then Return Nothing
