@@ -161,7 +161,6 @@ Public Class CryptorDataSet
                                   "Title, Phone, Email, Gender, KeyDate, ModifiedDate, " &
                                   "IsPrivate, [Public], Private " &
                               "FROM Profiles ORDER BY FName, LName"
-        Dim daInfo As New DataAdapter(mcnn.Client)
         Dim daNew As New DataAdapter(mcnn.Client) With {.SelectCommand = cmdInfo}
         daNew.Fill(mds, "ProfilesInfo")
     End Sub
@@ -186,7 +185,6 @@ Public Class CryptorDataSet
                                                  "FName + ' ' + LName as Name, P.* " &
                               "from Groups G, GroupProfiles GP, Profiles P " &
                               "where(G.GroupID = GP.GroupID And P.RecID = GP.ProfileID)"
-        Dim daInfo As New DataAdapter(mcnn.Client)
         Dim daNew As New DataAdapter(mcnn.Client) With {.SelectCommand = cmdInfo}
         daNew.Fill(mds, "GroupsInfo")
     End Sub
