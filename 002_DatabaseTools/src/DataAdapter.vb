@@ -158,8 +158,8 @@ Public Class DataAdapter
   ''' maps that name.
   ''' </summary>
   Public Function Fill(ByVal dataSet As System.Data.DataSet) As Integer
-    If mClient.Client = DatabaseClient.dbClient.OLE Then Return CType(mOleDa, System.Data.Common.DbDataAdapter).Fill(dataSet)
-    If mClient.Client = DatabaseClient.dbClient.SQL Then Return CType(mSQLDa, System.Data.Common.DbDataAdapter).Fill(dataSet)
+    If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.Fill(dataSet)
+    If mClient.Client = DatabaseClient.dbClient.SQL Then Return mSQLDa.Fill(dataSet)
   End Function
   Public Function Fill(ByVal dataSet As System.Data.DataSet, ByVal srcTable As String) As Integer
     If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.Fill(dataSet, srcTable)
@@ -183,8 +183,8 @@ Public Class DataAdapter
     If mClient.Client = DatabaseClient.dbClient.SQL Then Return mSQLDa.FillSchema(dataTable, schemaType)
   End Function
   Public Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType) As System.Data.DataTable()
-    If mClient.Client = DatabaseClient.dbClient.OLE Then Return CType(mOleDa, System.Data.Common.DbDataAdapter).FillSchema(dataSet, schemaType)
-    If mClient.Client = DatabaseClient.dbClient.SQL Then Return CType(mSQLDa, System.Data.Common.DbDataAdapter).FillSchema(dataSet, schemaType)
+    If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.FillSchema(dataSet, schemaType)
+    If mClient.Client = DatabaseClient.dbClient.SQL Then Return mSQLDa.FillSchema(dataSet, schemaType)
   End Function
   Public Function FillSchema(ByVal dataSet As System.Data.DataSet, ByVal schemaType As System.Data.SchemaType, ByVal srcTable As String) As System.Data.DataTable()
     If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.FillSchema(dataSet, schemaType, srcTable)
@@ -202,8 +202,8 @@ Public Class DataAdapter
   ''' Update throws. Returns the number of rows updated successfully.
   ''' </summary>
   Public Function Update(ByVal dataSet As System.Data.DataSet) As Integer
-    If mClient.Client = DatabaseClient.dbClient.OLE Then Return CType(mOleDa, System.Data.Common.DbDataAdapter).Update(dataSet)
-    If mClient.Client = DatabaseClient.dbClient.SQL Then Return CType(mSQLDa, System.Data.Common.DbDataAdapter).Update(dataSet)
+    If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.Update(dataSet)
+    If mClient.Client = DatabaseClient.dbClient.SQL Then Return mSQLDa.Update(dataSet)
   End Function
   Public Function Update(ByVal dataRows As System.Data.DataRow()) As Integer
     If mClient.Client = DatabaseClient.dbClient.OLE Then Return mOleDa.Update(dataRows)
