@@ -1,4 +1,3 @@
-Imports dbt
 Imports DevExpress.Utils.VisualEffects
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
