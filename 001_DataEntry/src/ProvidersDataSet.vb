@@ -51,7 +51,7 @@ Public Class ProvidersDataSet
     ''' the last row updated or added, or Nothing when the file gives no data set or no rows.
     ''' </summary>
     Public Function Import(ByVal Filename As String) As DataRow
-        Dim candd As New XMLImportExport(mcnn, Filename)
+        Dim ProviderFile As New XMLImportExport(mcnn, Filename)
         Dim count As Int16
 
         Dim dtImports As DataTable
@@ -61,7 +61,7 @@ Public Class ProvidersDataSet
         Dim newRow As DataRow
         Dim importedToRow As DataRow
 
-        mdsSource = candd.FillFromXML(False)
+        mdsSource = ProviderFile.FillFromXML(False)
 
         If mdsSource Is Nothing Then
             Return Nothing
