@@ -193,8 +193,8 @@ Partial Public Class Form2
         ' Example: ProviderID 7 with Inpatient gives the pattern "(007)*IP*.dat" in the data
         ' folder. The abbreviation must stay in step with ProjectAbbrev in EntryNodeTag.
         For Each Entry In System.IO.Directory.GetFiles(My.Settings.DataFolder, "(" & Row.Item("ProviderID").ToString.PadLeft(3, "0") & ")*" & Project & "*.dat")
-            Dim dot As Short = Entry.LastIndexOfAny("\/")
-            Dim RawFilename As String = Entry.Substring(dot + 1, Entry.Length - dot - 1)
+            Dim DelimBegin As Short = Entry.LastIndexOfAny("\/")
+            Dim RawFilename As String = Entry.Substring(DelimBegin + 1, Entry.Length - DelimBegin - 1)
             ' Bare file names shorter than 15 characters are skipped and get no file node.
             If RawFilename.Length >= 15 Then
                 AddFileNode(Tag, Entry)
