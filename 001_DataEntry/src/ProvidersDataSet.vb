@@ -109,7 +109,7 @@ Public Class ProvidersDataSet
     End Sub
 
     Public Function GetProviderRow(ByVal ProvID As Int16) As DataRow
-        Dim rows() As DataRow = ProvidersDataTable.Select("ProviderID = " & CStr(CInt(ProvID)), "")
+        Dim rows() As DataRow = ProvidersDataTable.Select("ProviderID = " & CStr(ProvID), "")
 
         ' Only the first match is used if ProviderID repeats.
         If rows.Length > 0 Then
