@@ -112,8 +112,7 @@ Public Class Export
         End Select
     End Sub
     Private Function GetProviderRow() As DataRow
-        Dim iProviderId As Int16 = mEntryData.GetProviderID
-        Return mProvData.GetProviderRow(iProviderId)
+        Return mProvData.GetProviderRow(mEntryData.GetProviderID)
     End Function
     Private Sub MakeRevs(ByRef strLine As String, ByVal ChargeRow As DataRow, ByVal x As Int16, ByRef TotalCharges As Double, ByRef TotalNonCharges As Double)
         Mid(strLine, x) = ChargeRow.Item("RevenueCode") & String.Empty
