@@ -62,40 +62,40 @@ Public Class Export
         SetFilename()
         Using s As New StreamWriter(mtxtFilename)
 
-        ' The visit, charge and diagnosis tables must be loaded before the visit rows are read.
-        mEntryData.LoadForExport()
+            ' The visit, charge and diagnosis tables must be loaded before the visit rows are read.
+            mEntryData.LoadForExport()
 
 
-        For Each drow As DataRow In mEntryData.VisitDataTable.Rows
-            Dim aRevs As DataRow() = mEntryData.GetRevs(drow.Item("ID"))
-            Dim aDiags As DataRow() = mEntryData.GetDiags(drow.Item("ID"))
-            Dim iRevsCount As Int16 = 0
-            Dim iDiagCount As Int16 = 0
-            If Not aRevs Is Nothing Then iRevsCount = aRevs.Length
-            If Not aDiags Is Nothing Then iDiagCount = aDiags.Length
-            ' Rounds up. For example, 45 charges give 2 + 1 = 3 pages and 44 give exactly 2.
-            Dim numRevPages As Int16 = Int(iRevsCount / REV_MAX) + IIf(iRevsCount Mod REV_MAX = 0, 0, 1)
-            Dim numDiagPages As Int16 = Int(iDiagCount / DIAG_MAX) + IIf(iDiagCount Mod DIAG_MAX = 0, 0, 1)
-            Dim RevIndex As Int16 = 0
-            Dim DiagIndex As Int16 = 0
-            ' A visit always gets at least one line, even with no charges and no diagnoses. It
-            ' gets as many lines as the larger of the charge and diagnosis page counts.
-            Dim iNumPages As Int16 = 1
-            If numRevPages > iNumPages Then iNumPages = numRevPages
-            If numDiagPages > iNumPages Then iNumPages = numDiagPages
-            ' These totals collect charges across all of this visit's pages. They are written only
-            ' on the last page.
-            Dim TotalCharges As Double = 0.0
-            Dim TotalNonCharges As Double = 0.0
-            For iPageLoop As Int16 = 1 To iNumPages
-                s.WriteLine(MakeLine(drow, iPageLoop, iNumPages, RevIndex, DiagIndex, TotalCharges, TotalNonCharges))
-                mLines += 1
+            For Each drow As DataRow In mEntryData.VisitDataTable.Rows
+                Dim aRevs As DataRow() = mEntryData.GetRevs(drow.Item("ID"))
+                Dim aDiags As DataRow() = mEntryData.GetDiags(drow.Item("ID"))
+                Dim iRevsCount As Int16 = 0
+                Dim iDiagCount As Int16 = 0
+                If Not aRevs Is Nothing Then iRevsCount = aRevs.Length
+                If Not aDiags Is Nothing Then iDiagCount = aDiags.Length
+                ' Rounds up. For example, 45 charges give 2 + 1 = 3 pages and 44 give exactly 2.
+                Dim numRevPages As Int16 = Int(iRevsCount / REV_MAX) + IIf(iRevsCount Mod REV_MAX = 0, 0, 1)
+                Dim numDiagPages As Int16 = Int(iDiagCount / DIAG_MAX) + IIf(iDiagCount Mod DIAG_MAX = 0, 0, 1)
+                Dim RevIndex As Int16 = 0
+                Dim DiagIndex As Int16 = 0
+                ' A visit always gets at least one line, even with no charges and no diagnoses. It
+                ' gets as many lines as the larger of the charge and diagnosis page counts.
+                Dim iNumPages As Int16 = 1
+                If numRevPages > iNumPages Then iNumPages = numRevPages
+                If numDiagPages > iNumPages Then iNumPages = numDiagPages
+                ' These totals collect charges across all of this visit's pages. They are written only
+                ' on the last page.
+                Dim TotalCharges As Double = 0.0
+                Dim TotalNonCharges As Double = 0.0
+                For iPageLoop As Int16 = 1 To iNumPages
+                    s.WriteLine(MakeLine(drow, iPageLoop, iNumPages, RevIndex, DiagIndex, TotalCharges, TotalNonCharges))
+                    mLines += 1
+                Next
+                mRecords += 1
             Next
-            mRecords += 1
-        Next
 
-        s.Flush()
-        s.Close()
+            s.Flush()
+            s.Close()
         End Using
     End Sub
     Private Sub SetFilename()
