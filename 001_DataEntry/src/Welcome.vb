@@ -313,14 +313,14 @@ Public Class Welcome
     End Sub
 
     Private Sub edtImport_ButtonPressed(sender As Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles edtImport.ButtonPressed
-        Dim fbd As New OpenFileDialog
+        Dim ofd As New OpenFileDialog
         Dim filter As New FileDialogFilter("Data Entry Provider File", "*.dep")
-        fbd.Filter = filter.ToString
-        fbd.Multiselect = False
+        ofd.Filter = filter.ToString
+        ofd.Multiselect = False
 
-        If fbd.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        If ofd.ShowDialog() = Windows.Forms.DialogResult.OK Then
 
-            edtImport.EditValue = fbd.FileName
+            edtImport.EditValue = ofd.FileName
         End If
     End Sub
 
