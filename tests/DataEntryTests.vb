@@ -1,7 +1,7 @@
 Imports DataEntry
 
 ''' <summary>
-''' The helpers the program's jobs rest on: file names, dialog filters, the XML provider file and
+''' The helpers the program rests on: file names, dialog filters, the XML provider file and
 ''' its import into providers.dat.
 ''' </summary>
 Public Class DataEntryTests

@@ -1,7 +1,7 @@
 Imports DataEntry
 
 ''' <summary>
-''' Export: the fixed-width UB-04 lines of a month file, and Form2's export job that encrypts them.
+''' Export: the fixed-width UB-04 lines of a month file, and Form2's export that encrypts them.
 ''' </summary>
 Public Class ExportTests
 
@@ -100,7 +100,7 @@ Public Class ExportTests
         At(lines(4), 1039, "    ", 2777, "0001", 2801, "1  1")
     End Sub
 
-    ' ---- Form2's export job ----
+    ' ---- Form2's export ----
 
     ''' <summary>Form2 shown on the data folder, its one file node focused.</summary>
     Private Shared Function ShowForm2() As Form2
